@@ -1,0 +1,79 @@
+Option Strict On
+Option Explicit On
+
+Imports System
+
+
+'''<summary>
+'''  A strongly-typed resource class, for looking up localized strings, etc.
+'''</summary>
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+Friend Class Resource1
+    
+    Private Shared resourceMan As Global.System.Resources.ResourceManager
+    
+    Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+    
+    Friend Sub New()
+        MyBase.New()
+    End Sub
+    
+    '''<summary>
+    '''  Returns the cached ResourceManager instance used by this class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+        Get
+            If Object.ReferenceEquals(resourceMan, Nothing) Then
+                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Topsolid_LTL_lip_t_lob_.Resource1", GetType(Resource1).Assembly)
+                resourceMan = temp
+            End If
+            Return resourceMan
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Overrides the current thread's CurrentUICulture property for all
+    '''  resource lookups using this strongly typed resource class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
+        Get
+            Return resourceCulture
+        End Get
+        Set
+            resourceCulture = value
+        End Set
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend Shared ReadOnly Property logo() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("logo", resourceCulture)
+            Return CType(obj,System.Drawing.Bitmap)
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized resource of type System.Byte[].
+    '''</summary>
+    Friend Shared ReadOnly Property toplip() As Byte()
+        Get
+            Dim obj As Object = ResourceManager.GetObject("toplip", resourceCulture)
+            Return CType(obj,Byte())
+        End Get
+    End Property
+    
+    '''<summary>
+    '''  Looks up a localized resource of type System.Byte[].
+    '''</summary>
+    Friend Shared ReadOnly Property toplip_1() As Byte()
+        Get
+            Dim obj As Object = ResourceManager.GetObject("toplip_1", resourceCulture)
+            Return CType(obj,Byte())
+        End Get
+    End Property
+End Class
