@@ -1,0 +1,73 @@
+' Each test runs in a new temporary working folder holding an empty "c:" folder, so that
+' c:\toplip.syn (under MONO_IOMAP=drive) is a file of that folder.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class MainFormTests
+    Implements IDisposable
+
+    Private ReadOnly oldDir As String = Environment.CurrentDirectory
+    Private ReadOnly workDir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly form As New Topsolid_LTL_lip_t_lob_.MainForm()
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(workDir, "c:"))
+        Environment.CurrentDirectory = workDir
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+        Environment.CurrentDirectory = oldDir
+        Directory.Delete(workDir, True)
+    End Sub
+
+    Private Function Find(Of T As Control)(name As String) As T
+        Return CType(form.Controls.Find(name, True)(0), T)
+    End Function
+
+    <Fact>
+    Public Sub ProgramStartsAndStaysUp()
+        ' The built program itself, as the README starts it; xunit's shadow copy lacks its .config.
+        Dim program As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TopsolidLTLliptlob.exe")
+        Dim info As New ProcessStartInfo("mono", """" & program & """")
+        info.WorkingDirectory = workDir
+        info.EnvironmentVariables("MONO_IOMAP") = "drive"
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        info.RedirectStandardError = True
+        Using running As Process = Process.Start(info)
+            Dim ended As Boolean = running.WaitForExit(8000)
+            If Not ended Then running.Kill()
+            Dim output As String = running.StandardOutput.ReadToEnd() & running.StandardError.ReadToEnd()
+            Assert.False(ended, "the program ended by itself: " & output)
+            Assert.DoesNotContain("Exception", output)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub LoadShowsLogoAndTicksBoxIffSyntaxFileExists(synExists As Boolean)
+        If synExists Then File.WriteAllText("c:\toplip.syn", "syn")
+        form.Show()
+        Assert.NotNull(Find(Of PictureBox)("pictureBox1").Image)
+        Assert.Equal(synExists, Find(Of CheckBox)("checkBox1").Checked)
+    End Sub
+
+    <Fact>
+    Public Sub CompileWritesLobBesideLip()
+        File.WriteAllText("c:\toplip.syn", "syn")
+        Dim lip As String = Path.Combine(workDir, "part one.lip")
+        Dim lob As String = Path.Combine(workDir, "part one.lob")
+        File.WriteAllText(lip, "lip source")
+        form.Show()
+        Find(Of TextBox)("textBox1").Text = lip
+        form.CompilerClick(Nothing, Nothing)
+        Assert.Equal(lob, Find(Of TextBox)("textBox2").Text)
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        While Not File.Exists(lob) AndAlso waited.ElapsedMilliseconds < 20000
+            Threading.Thread.Sleep(100)
+        End While
+        Threading.Thread.Sleep(200)
+        Assert.Equal("lip source", File.ReadAllText(lob))
+    End Sub
+End Class
