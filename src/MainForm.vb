@@ -23,7 +23,7 @@ Public Partial Class MainForm
 			'Has file
 			checkBox1.Checked = True
 		Else
-			System.IO.File.WriteAllBytes  ( "C:\toplip.syn", Resource1.toplip )
+			System.IO.File.WriteAllBytes  ( "c:\toplip.syn", Resource1.toplip )
 			'file not exists >> copy from resource >> 
 		End If
 		' Checked again after writing, so the box shows whether the copy really landed.

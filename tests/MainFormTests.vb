@@ -70,4 +70,22 @@ Public Class MainFormTests
         Threading.Thread.Sleep(200)
         Assert.Equal("lip source", File.ReadAllText(lob))
     End Sub
+
+    <Fact>
+    Public Sub CopyWritesSyntaxFileFromResourceAndTicksBox()
+        form.Show()
+        form.Button1Click(Nothing, Nothing)
+        Dim resources As New Resources.ResourceManager("Topsolid_LTL_lip_t_lob_.Resource1", GetType(Topsolid_LTL_lip_t_lob_.MainForm).Assembly)
+        Assert.Equal(CType(resources.GetObject("toplip"), Byte()), File.ReadAllBytes("c:\toplip.syn"))
+        Assert.True(Find(Of CheckBox)("checkBox1").Checked)
+    End Sub
+
+    <Fact>
+    Public Sub CopyLeavesExistingSyntaxFileAndTicksBox()
+        File.WriteAllText("c:\toplip.syn", "user's own")
+        form.Show()
+        form.Button1Click(Nothing, Nothing)
+        Assert.Equal("user's own", File.ReadAllText("c:\toplip.syn"))
+        Assert.True(Find(Of CheckBox)("checkBox1").Checked)
+    End Sub
 End Class
