@@ -22,6 +22,7 @@ Partial Class MainForm
 	Private label3 As System.Windows.Forms.Label
 	Private openFileDialog2 As System.Windows.Forms.OpenFileDialog
 	Private openFileDialog1 As System.Windows.Forms.OpenFileDialog
+	Private buttonLOB As System.Windows.Forms.Button
 	Private buttonLIP As System.Windows.Forms.Button
 	Private label2 As System.Windows.Forms.Label
 	Private label1 As System.Windows.Forms.Label
@@ -47,6 +48,7 @@ Partial Class MainForm
 		Me.label1 = New System.Windows.Forms.Label()
 		Me.label2 = New System.Windows.Forms.Label()
 		Me.buttonLIP = New System.Windows.Forms.Button()
+		Me.buttonLOB = New System.Windows.Forms.Button()
 		Me.openFileDialog1 = New System.Windows.Forms.OpenFileDialog()
 		Me.openFileDialog2 = New System.Windows.Forms.OpenFileDialog()
 		Me.compiler = New System.Windows.Forms.Button()
@@ -159,6 +161,16 @@ Partial Class MainForm
 		Me.buttonLIP.UseVisualStyleBackColor = true
 		AddHandler Me.buttonLIP.Click, AddressOf Me.ButtonLIPClick
 		'
+		'buttonLOB
+		'
+		Me.buttonLOB.Location = New System.Drawing.Point(277, 87)
+		Me.buttonLOB.Name = "buttonLOB"
+		Me.buttonLOB.Size = New System.Drawing.Size(52, 21)
+		Me.buttonLOB.TabIndex = 9
+		Me.buttonLOB.Text = "browse"
+		Me.buttonLOB.UseVisualStyleBackColor = true
+		AddHandler Me.buttonLOB.Click, AddressOf Me.ButtonLOBClick
+		'
 		'openFileDialog1
 		'
 		Me.openFileDialog1.FileName = "openFileDialog1"
@@ -183,6 +195,7 @@ Partial Class MainForm
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.ClientSize = New System.Drawing.Size(497, 330)
 		Me.Controls.Add(Me.compiler)
+		Me.Controls.Add(Me.buttonLOB)
 		Me.Controls.Add(Me.buttonLIP)
 		Me.Controls.Add(Me.label2)
 		Me.Controls.Add(Me.label1)

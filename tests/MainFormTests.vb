@@ -88,4 +88,46 @@ Public Class MainFormTests
         Assert.Equal("user's own", File.ReadAllText("c:\toplip.syn"))
         Assert.True(Find(Of CheckBox)("checkBox1").Checked)
     End Sub
+
+    ' Answers Mono's file dialog once it is up, as a user would: gives its focused "File name"
+    ' box the answer and clicks Open, or clicks Cancel when answer is Nothing.
+    ' The dialog opens in the last folder it saw, or in the Desktop when that folder is gone,
+    ' and stops on an error box when the Desktop is missing too, as it is on a headless machine.
+    Private Sub AnswerFileDialog(answer As String)
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                If dialog Is Nothing Then Return
+                timer.Stop()
+                If answer Is Nothing Then
+                    dialog.CancelButton.PerformClick()
+                Else
+                    dialog.ActiveControl.Text = answer
+                    dialog.AcceptButton.PerformClick()
+                End If
+            End Sub
+        timer.Start()
+    End Sub
+
+    <Theory>
+    <InlineData("buttonLIP", "textBox1", "part.lip")>
+    <InlineData("buttonLOB", "textBox2", "part.lob")>
+    Public Sub BrowseShowsChosenFullPath(button As String, textBox As String, chosen As String)
+        File.WriteAllText(chosen, "")
+        form.Show()
+        AnswerFileDialog(Path.Combine(workDir, chosen))
+        Find(Of Button)(button).PerformClick()
+        Assert.Equal(Path.Combine(workDir, chosen), Find(Of TextBox)(textBox).Text)
+    End Sub
+
+    <Fact>
+    Public Sub BrowseCancelledLeavesTextBox()
+        form.Show()
+        Dim before As String = Find(Of TextBox)("textBox1").Text
+        AnswerFileDialog(Nothing)
+        Find(Of Button)("buttonLIP").PerformClick()
+        Assert.Equal(before, Find(Of TextBox)("textBox1").Text)
+    End Sub
 End Class
