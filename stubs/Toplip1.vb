@@ -3,10 +3,6 @@
 ' beside the .lip, holding the .lip's content: no real compiling is done.
 Module Toplip1
     Function Main(args As String()) As Integer
-        If args.Length <> 1 Then
-            Console.Error.WriteLine("usage: toplip_1 ""file.lip""")
-            Return 2
-        End If
         Dim lip As String = args(0)
         If Not IO.File.Exists("c:\toplip.syn") Then
             Console.Error.WriteLine("c:\toplip.syn not found")
