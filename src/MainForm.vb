@@ -23,8 +23,13 @@ Public Partial Class MainForm
 			'Has file
 			checkBox1.Checked = True
 		Else
-			System.IO.File.WriteAllBytes  ( "c:\toplip.syn", Resource1.toplip )
-			'file not exists >> copy from resource >> 
+			' Where c:\ can't be written (no rights, no such drive), nothing is written and the box stays unticked.
+			Try
+				System.IO.File.WriteAllBytes  ( "c:\toplip.syn", Resource1.toplip )
+				'file not exists >> copy from resource >> 
+			Catch ex As UnauthorizedAccessException
+			Catch ex As System.IO.IOException
+			End Try
 		End If
 		' Checked again after writing, so the box shows whether the copy really landed.
 		If (checkSYN("c:\toplip.syn")) Then

@@ -89,6 +89,14 @@ Public Class MainFormTests
         Assert.True(Find(Of CheckBox)("checkBox1").Checked)
     End Sub
 
+    <Fact>
+    Public Sub CopyWhereCannotWriteLeavesBoxUnticked()
+        Directory.Delete("c:")
+        form.Show()
+        form.Button1Click(Nothing, Nothing)
+        Assert.False(Find(Of CheckBox)("checkBox1").Checked)
+    End Sub
+
     ' Answers Mono's file dialog once it is up, as a user would: gives its focused "File name"
     ' box the answer and clicks Open, or clicks Cancel when answer is Nothing.
     ' The dialog opens in the last folder it saw, or in the Desktop when that folder is gone,
