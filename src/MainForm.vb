@@ -50,22 +50,26 @@ Public Partial Class MainForm
 	End Sub
 	Sub CompilerClick(ByVal sender As Object, ByVal e As EventArgs)
 		' The leading backslash puts the compiler at the current drive's root; each click
-		' overwrites it.
+		' overwrites it, unless a compiler started by an earlier click still runs from it.
 		Dim nameExport As String ="\toplip_1.exe"
 		Dim myProcessStartInfo As New ProcessStartInfo 	
 		Dim resourceManager As New System.Resources.ResourceManager("Topsolid_LTL(lip_t_lob).Resource", Reflection.Assembly.GetExecutingAssembly)
 		'Open exe from resource
-		Using FS As New System.IO.FileStream(nameExport, System.IO.FileMode.Create)
-			'Tworzymy juz na dysku plik ...
-			FS.Write(Resource1.toplip_1, 0, Resource1.toplip_1.Length)
-		End Using
+		Try
+			Using FS As New System.IO.FileStream(nameExport, System.IO.FileMode.Create)
+				'Tworzymy juz na dysku plik ...
+				FS.Write(Resource1.toplip_1, 0, Resource1.toplip_1.Length)
+			End Using
+		Catch ex As System.IO.IOException
+			' Still in use: it holds the same compiler, so it is started again as it is.
+		End Try
 		myProcessStartInfo.FileName = nameExport
 		' Quoted so a path with spaces reaches the compiler as one argument.
 		myProcessStartInfo.Arguments = " """ & TextBox1.Text & """"
 		' Start does not wait, so the name below appears before compiling ends, success or not.
 		System.Diagnostics.Process.Start(myProcessStartInfo)	
-		' Swaps the last three characters: D:\a\test.lip gives D:\a\test.lob.
-		TextBox2.Text = Me.TextBox1.Text.Substring(0, Me.TextBox1.Text.Length - 3) & "lob"
+		' Swaps the last three characters: D:\a\test.lip gives D:\a\test.lob; a shorter text gives no name.
+		If Me.TextBox1.Text.Length >= 3 Then TextBox2.Text = Me.TextBox1.Text.Substring(0, Me.TextBox1.Text.Length - 3) & "lob"
 	End Sub
 	Public Sub TextBox1TextChanged(ByVal sender As Object, ByVal e As EventArgs)
 	End Sub

@@ -72,6 +72,14 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub CompileWithEmptyLipLeavesLobBox()
+        form.Show()
+        Find(Of TextBox)("textBox1").Text = ""
+        form.CompilerClick(Nothing, Nothing)
+        Assert.Equal("", Find(Of TextBox)("textBox2").Text)
+    End Sub
+
+    <Fact>
     Public Sub CopyWritesSyntaxFileFromResourceAndTicksBox()
         form.Show()
         form.Button1Click(Nothing, Nothing)
