@@ -10,7 +10,6 @@ Public Partial Class MainForm
 	End Sub
 	
 	Sub MainFormLoad(ByVal sender As Object, ByVal e As EventArgs)
-        Dim resourceManager As New System.Resources.ResourceManager("Topsolid_LTL(lip_t_lob).Resource", Reflection.Assembly.GetExecutingAssembly)
 		pictureBox1.Image = Resource1.logo
 		
 		' The checkbox is display-only, with AutoCheck and Enabled off, so code alone sets it.
@@ -53,7 +52,6 @@ Public Partial Class MainForm
 		' overwrites it, unless a compiler started by an earlier click still runs from it.
 		Dim nameExport As String ="\toplip_1.exe"
 		Dim myProcessStartInfo As New ProcessStartInfo 	
-		Dim resourceManager As New System.Resources.ResourceManager("Topsolid_LTL(lip_t_lob).Resource", Reflection.Assembly.GetExecutingAssembly)
 		'Open exe from resource
 		Try
 			Using FS As New System.IO.FileStream(nameExport, System.IO.FileMode.Create)
